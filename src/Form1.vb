@@ -1,0 +1,137 @@
+Partial Public Class Form1
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+    <STAThread()> Public Shared Sub Main()
+        Application.Run(New Form1())
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        pList.Items.Clear()
+
+        Dim i As Integer
+        Dim regKey9
+        Dim key As Microsoft.Win32.RegistryKey
+        Dim sname
+        Dim subKey As Microsoft.Win32.RegistryKey
+        Dim dname
+
+        key = Microsoft.Win32.Registry.LocalMachine
+
+        regKey9 = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall"
+        key = key.OpenSubKey(regKey9)
+
+        Dim name As String
+        Dim sub_name As String()
+
+        sub_name = key.GetSubKeyNames()
+
+        ' The count covers every subkey, hidden ones included; the sorted list gets one item per
+        ' subkey.
+        keyCount.Text = "Ключей: " & sub_name.Length.ToString
+
+        For i = 0 To sub_name.Length - 1
+            sname = regKey9 + "\" + sub_name(i)
+            subKey = Microsoft.Win32.Registry.LocalMachine
+            subKey = subKey.OpenSubKey(sname)
+            dname = CStr(subKey.GetValue("DisplayName"))
+            ' CStr keeps a missing value as Nothing, and this comparison also matches an empty
+            ' string, so both show under the key name.
+            If dname = Nothing Then
+                dname = "скрытый: " & sub_name(i)
+            End If
+            pList.Items.Add(dname)
+        Next
+
+        key.Close()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim form2 As Form2 = New Form2
+        Dim csv As Boolean
+
+        If form2.ShowDialog(Me) = DialogResult.OK Then
+            csv = form2.chkHiddenKeys.Checked
+        Else
+            csv = False
+            Return
+        End If
+
+        Dim strFile As String
+        save.ShowDialog()
+        If save.FileName = Nothing Then
+            Return
+        End If
+        strFile = save.FileName
+        ' Clearing FileName makes a later cancelled dialog return an empty name instead of the
+        ' previous file.
+        save.Reset()
+
+        Dim file As IO.StreamWriter
+        file = IO.File.CreateText(strFile)
+
+        file.WriteLine(readInsApp(csv))
+        MsgBox("Экспорт в файл завершен.", MsgBoxStyle.Information, ActiveForm.Text)
+
+        file.Close()
+        file = Nothing
+    End Sub
+
+
+    ''' <summary>
+    ''' Builds the export text: a count line, then one name per line.
+    ''' </summary>
+    Public Function readInsApp(ByVal includeHiddenKeys As Boolean) As Object
+        Dim hiddenFlag As Boolean = True
+        Dim i As Integer
+        Dim regKey9
+        Dim key As Microsoft.Win32.RegistryKey
+        Dim keyPath
+        Dim subKey As Microsoft.Win32.RegistryKey
+        Dim sname As String
+
+        key = Microsoft.Win32.Registry.LocalMachine
+
+        regKey9 = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall"
+        key = key.OpenSubKey(regKey9)
+
+        Dim name As String
+        Dim sub_name As String()
+
+        sub_name = key.GetSubKeyNames()
+
+        name = "Ключей: " & sub_name.Length.ToString & vbCrLf
+
+        For i = 0 To sub_name.Length - 1
+            keyPath = regKey9 + "\" + sub_name(i)
+            subKey = Microsoft.Win32.Registry.LocalMachine
+            subKey = subKey.OpenSubKey(keyPath)
+            sname = ""
+            sname = subKey.GetValue("DisplayName")
+            ' Hidden entries are labelled only when includeHiddenKeys is True; otherwise sname
+            ' stays empty and the entry is left out, though the count line still includes it.
+            If sname = Nothing And includeHiddenKeys = hiddenFlag Then
+                sname = "скрытый: " & sub_name(i)
+            End If
+            ' The line break is added only to non-empty names, so skipped entries leave no blank
+            ' lines.
+            If sname <> Nothing Then
+                sname = sname & vbCrLf
+            End If
+            name = name & sname
+        Next
+
+        key.Close()
+
+        Return name
+    End Function
+
+End Class
