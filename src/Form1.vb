@@ -79,7 +79,7 @@ Partial Public Class Form1
         file = IO.File.CreateText(strFile)
 
         file.WriteLine(readInsApp(csv))
-        MsgBox("Экспорт в файл завершен.", MsgBoxStyle.Information, ActiveForm.Text)
+        MsgBox("Экспорт в файл завершен.", MsgBoxStyle.Information, Me.Text)
 
         file.Close()
         file = Nothing
