@@ -43,6 +43,7 @@ Partial Public Class Form1
             subKey = Microsoft.Win32.Registry.LocalMachine
             subKey = subKey.OpenSubKey(sname)
             dname = CStr(subKey.GetValue("DisplayName"))
+            subKey.Close()
             ' CStr keeps a missing value as Nothing, and this comparison also matches an empty
             ' string, so both show under the key name.
             If dname = Nothing Then
@@ -60,8 +61,10 @@ Partial Public Class Form1
 
         If form2.ShowDialog(Me) = DialogResult.OK Then
             csv = form2.chkHiddenKeys.Checked
+            form2.Dispose()
         Else
             csv = False
+            form2.Dispose()
             Return
         End If
 
@@ -73,15 +76,17 @@ Partial Public Class Form1
         strFile = save.FileName
         ' Clearing FileName makes a later cancelled dialog return an empty name instead of the
         ' previous file.
-        save.Reset()
+        save.FileName = ""
 
         Dim file As IO.StreamWriter
         file = IO.File.CreateText(strFile)
 
-        file.WriteLine(readInsApp(csv))
-        MsgBox("Экспорт в файл завершен.", MsgBoxStyle.Information, Me.Text)
-
-        file.Close()
+        Try
+            file.WriteLine(readInsApp(csv))
+            MsgBox("Экспорт в файл завершен.", MsgBoxStyle.Information, Me.Text)
+        Finally
+            file.Close()
+        End Try
         file = Nothing
     End Sub
 
@@ -116,6 +121,7 @@ Partial Public Class Form1
             subKey = subKey.OpenSubKey(keyPath)
             sname = ""
             sname = subKey.GetValue("DisplayName")
+            subKey.Close()
             ' Hidden entries are labelled only when includeHiddenKeys is True; otherwise sname
             ' stays empty and the entry is left out, though the count line still includes it.
             If sname = Nothing And includeHiddenKeys = hiddenFlag Then
