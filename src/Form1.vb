@@ -18,7 +18,7 @@ Partial Public Class Form1
         pList.Items.Clear()
 
         Dim i As Integer
-        Dim regKey9
+        Dim uninstallKeyPath
         Dim key As Microsoft.Win32.RegistryKey
         Dim sname
         Dim subKey As Microsoft.Win32.RegistryKey
@@ -26,8 +26,8 @@ Partial Public Class Form1
 
         key = Microsoft.Win32.Registry.LocalMachine
 
-        regKey9 = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall"
-        key = key.OpenSubKey(regKey9)
+        uninstallKeyPath = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall"
+        key = key.OpenSubKey(uninstallKeyPath)
 
         Dim name As String
         Dim sub_name As String()
@@ -39,7 +39,7 @@ Partial Public Class Form1
         keyCount.Text = "Ключей: " & sub_name.Length.ToString
 
         For i = 0 To sub_name.Length - 1
-            sname = regKey9 + "\" + sub_name(i)
+            sname = uninstallKeyPath + "\" + sub_name(i)
             subKey = Microsoft.Win32.Registry.LocalMachine
             subKey = subKey.OpenSubKey(sname)
             dname = CStr(subKey.GetValue("DisplayName"))
@@ -97,7 +97,7 @@ Partial Public Class Form1
     Public Function readInsApp(ByVal includeHiddenKeys As Boolean) As Object
         Dim hiddenFlag As Boolean = True
         Dim i As Integer
-        Dim regKey9
+        Dim uninstallKeyPath
         Dim key As Microsoft.Win32.RegistryKey
         Dim keyPath
         Dim subKey As Microsoft.Win32.RegistryKey
@@ -105,8 +105,8 @@ Partial Public Class Form1
 
         key = Microsoft.Win32.Registry.LocalMachine
 
-        regKey9 = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall"
-        key = key.OpenSubKey(regKey9)
+        uninstallKeyPath = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall"
+        key = key.OpenSubKey(uninstallKeyPath)
 
         Dim name As String
         Dim sub_name As String()
@@ -116,7 +116,7 @@ Partial Public Class Form1
         name = "Ключей: " & sub_name.Length.ToString & vbCrLf
 
         For i = 0 To sub_name.Length - 1
-            keyPath = regKey9 + "\" + sub_name(i)
+            keyPath = uninstallKeyPath + "\" + sub_name(i)
             subKey = Microsoft.Win32.Registry.LocalMachine
             subKey = subKey.OpenSubKey(keyPath)
             sname = ""
