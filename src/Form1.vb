@@ -30,16 +30,16 @@ Partial Public Class Form1
         key = key.OpenSubKey(uninstallKeyPath)
 
         Dim name As String
-        Dim sub_name As String()
+        Dim subKeyNames As String()
 
-        sub_name = key.GetSubKeyNames()
+        subKeyNames = key.GetSubKeyNames()
 
         ' The count covers every subkey, hidden ones included; the sorted list gets one item per
         ' subkey.
-        keyCount.Text = "Ключей: " & sub_name.Length.ToString
+        keyCount.Text = "Ключей: " & subKeyNames.Length.ToString
 
-        For i = 0 To sub_name.Length - 1
-            sname = uninstallKeyPath + "\" + sub_name(i)
+        For i = 0 To subKeyNames.Length - 1
+            sname = uninstallKeyPath + "\" + subKeyNames(i)
             subKey = Microsoft.Win32.Registry.LocalMachine
             subKey = subKey.OpenSubKey(sname)
             dname = CStr(subKey.GetValue("DisplayName"))
@@ -47,7 +47,7 @@ Partial Public Class Form1
             ' CStr keeps a missing value as Nothing, and this comparison also matches an empty
             ' string, so both show under the key name.
             If dname = Nothing Then
-                dname = "скрытый: " & sub_name(i)
+                dname = "скрытый: " & subKeyNames(i)
             End If
             pList.Items.Add(dname)
         Next
@@ -109,14 +109,14 @@ Partial Public Class Form1
         key = key.OpenSubKey(uninstallKeyPath)
 
         Dim name As String
-        Dim sub_name As String()
+        Dim subKeyNames As String()
 
-        sub_name = key.GetSubKeyNames()
+        subKeyNames = key.GetSubKeyNames()
 
-        name = "Ключей: " & sub_name.Length.ToString & vbCrLf
+        name = "Ключей: " & subKeyNames.Length.ToString & vbCrLf
 
-        For i = 0 To sub_name.Length - 1
-            keyPath = uninstallKeyPath + "\" + sub_name(i)
+        For i = 0 To subKeyNames.Length - 1
+            keyPath = uninstallKeyPath + "\" + subKeyNames(i)
             subKey = Microsoft.Win32.Registry.LocalMachine
             subKey = subKey.OpenSubKey(keyPath)
             sname = ""
@@ -125,7 +125,7 @@ Partial Public Class Form1
             ' Hidden entries are labelled only when includeHiddenKeys is True; otherwise sname
             ' stays empty and the entry is left out, though the count line still includes it.
             If sname = Nothing And includeHiddenKeys = hiddenFlag Then
-                sname = "скрытый: " & sub_name(i)
+                sname = "скрытый: " & subKeyNames(i)
             End If
             ' The line break is added only to non-empty names, so skipped entries leave no blank
             ' lines.
