@@ -20,16 +20,15 @@ Partial Public Class Form1
         Dim i As Integer
         Dim uninstallKeyPath
         Dim key As Microsoft.Win32.RegistryKey
-        Dim sname
+        Dim keyPath
         Dim subKey As Microsoft.Win32.RegistryKey
-        Dim dname
+        Dim displayName
 
         key = Microsoft.Win32.Registry.LocalMachine
 
         uninstallKeyPath = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall"
         key = key.OpenSubKey(uninstallKeyPath)
 
-        Dim name As String
         Dim subKeyNames As String()
 
         subKeyNames = key.GetSubKeyNames()
@@ -39,17 +38,17 @@ Partial Public Class Form1
         keyCount.Text = "Ключей: " & subKeyNames.Length.ToString
 
         For i = 0 To subKeyNames.Length - 1
-            sname = uninstallKeyPath + "\" + subKeyNames(i)
+            keyPath = uninstallKeyPath + "\" + subKeyNames(i)
             subKey = Microsoft.Win32.Registry.LocalMachine
-            subKey = subKey.OpenSubKey(sname)
-            dname = CStr(subKey.GetValue("DisplayName"))
+            subKey = subKey.OpenSubKey(keyPath)
+            displayName = CStr(subKey.GetValue("DisplayName"))
             subKey.Close()
             ' CStr keeps a missing value as Nothing, and this comparison also matches an empty
             ' string, so both show under the key name.
-            If dname = Nothing Then
-                dname = "скрытый: " & subKeyNames(i)
+            If displayName = Nothing Then
+                displayName = "скрытый: " & subKeyNames(i)
             End If
-            pList.Items.Add(dname)
+            pList.Items.Add(displayName)
         Next
 
         key.Close()
