@@ -94,49 +94,48 @@ Partial Public Class Form1
     ''' Builds the export text: a count line, then one name per line.
     ''' </summary>
     Public Function readInsApp(ByVal includeHiddenKeys As Boolean) As Object
-        Dim hiddenFlag As Boolean = True
         Dim i As Integer
         Dim uninstallKeyPath
         Dim key As Microsoft.Win32.RegistryKey
         Dim keyPath
         Dim subKey As Microsoft.Win32.RegistryKey
-        Dim sname As String
+        Dim displayName As String
 
         key = Microsoft.Win32.Registry.LocalMachine
 
         uninstallKeyPath = "SOFTWARE\Microsoft\Windows\CurrentVersion\Uninstall"
         key = key.OpenSubKey(uninstallKeyPath)
 
-        Dim name As String
+        Dim exportText As String
         Dim subKeyNames As String()
 
         subKeyNames = key.GetSubKeyNames()
 
-        name = "Ключей: " & subKeyNames.Length.ToString & vbCrLf
+        exportText = "Ключей: " & subKeyNames.Length.ToString & vbCrLf
 
         For i = 0 To subKeyNames.Length - 1
             keyPath = uninstallKeyPath + "\" + subKeyNames(i)
             subKey = Microsoft.Win32.Registry.LocalMachine
             subKey = subKey.OpenSubKey(keyPath)
-            sname = ""
-            sname = subKey.GetValue("DisplayName")
+            displayName = subKey.GetValue("DisplayName")
             subKey.Close()
-            ' Hidden entries are labelled only when includeHiddenKeys is True; otherwise sname
-            ' stays empty and the entry is left out, though the count line still includes it.
-            If sname = Nothing And includeHiddenKeys = hiddenFlag Then
-                sname = "скрытый: " & subKeyNames(i)
+            ' Hidden entries are labelled only when includeHiddenKeys is True; otherwise
+            ' displayName stays empty and the entry is left out, though the count line still
+            ' includes it.
+            If displayName = Nothing And includeHiddenKeys Then
+                displayName = "скрытый: " & subKeyNames(i)
             End If
             ' The line break is added only to non-empty names, so skipped entries leave no blank
             ' lines.
-            If sname <> Nothing Then
-                sname = sname & vbCrLf
+            If displayName <> Nothing Then
+                displayName = displayName & vbCrLf
             End If
-            name = name & sname
+            exportText = exportText & displayName
         Next
 
         key.Close()
 
-        Return name
+        Return exportText
     End Function
 
 End Class
