@@ -56,13 +56,12 @@ Partial Public Class Form1
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim form2 As Form2 = New Form2
-        Dim csv As Boolean
+        Dim includeHiddenKeys As Boolean
 
         If form2.ShowDialog(Me) = DialogResult.OK Then
-            csv = form2.chkHiddenKeys.Checked
+            includeHiddenKeys = form2.chkHiddenKeys.Checked
             form2.Dispose()
         Else
-            csv = False
             form2.Dispose()
             Return
         End If
@@ -81,12 +80,11 @@ Partial Public Class Form1
         file = IO.File.CreateText(strFile)
 
         Try
-            file.WriteLine(readInsApp(csv))
+            file.WriteLine(readInsApp(includeHiddenKeys))
             MsgBox("Экспорт в файл завершен.", MsgBoxStyle.Information, Me.Text)
         Finally
             file.Close()
         End Try
-        file = Nothing
     End Sub
 
 
