@@ -17,29 +17,29 @@ Partial Public Class Form2
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
-    Friend WithEvents group_1 As System.Windows.Forms.GroupBox
+    Friend WithEvents grpOptions As System.Windows.Forms.GroupBox
     Friend WithEvents chkHiddenKeys As System.Windows.Forms.CheckBox
     Friend WithEvents btnOK As System.Windows.Forms.Button
     Friend WithEvents btnCancel As System.Windows.Forms.Button
 
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(Form2))
-        Me.group_1 = New System.Windows.Forms.GroupBox
+        Me.grpOptions = New System.Windows.Forms.GroupBox
         Me.chkHiddenKeys = New System.Windows.Forms.CheckBox
         Me.btnOK = New System.Windows.Forms.Button
         Me.btnCancel = New System.Windows.Forms.Button
-        Me.group_1.SuspendLayout()
+        Me.grpOptions.SuspendLayout()
         Me.SuspendLayout()
         '
-        'group_1
+        'grpOptions
         '
-        Me.group_1.Controls.AddRange(New System.Windows.Forms.Control() {Me.chkHiddenKeys})
-        Me.group_1.Location = New System.Drawing.Point(8, 8)
-        Me.group_1.Name = "group_1"
-        Me.group_1.Size = New System.Drawing.Size(296, 64)
-        Me.group_1.TabIndex = 0
-        Me.group_1.TabStop = False
-        Me.group_1.Text = "Параметры экспорта в файл"
+        Me.grpOptions.Controls.AddRange(New System.Windows.Forms.Control() {Me.chkHiddenKeys})
+        Me.grpOptions.Location = New System.Drawing.Point(8, 8)
+        Me.grpOptions.Name = "grpOptions"
+        Me.grpOptions.Size = New System.Drawing.Size(296, 64)
+        Me.grpOptions.TabIndex = 0
+        Me.grpOptions.TabStop = False
+        Me.grpOptions.Text = "Параметры экспорта в файл"
         '
         'chkHiddenKeys
         '
@@ -78,7 +78,7 @@ Partial Public Class Form2
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.CancelButton = Me.btnCancel
         Me.ClientSize = New System.Drawing.Size(314, 111)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnCancel, Me.btnOK, Me.group_1})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnCancel, Me.btnOK, Me.grpOptions})
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
@@ -87,7 +87,7 @@ Partial Public Class Form2
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Параметры экспорта"
-        Me.group_1.ResumeLayout(False)
+        Me.grpOptions.ResumeLayout(False)
         Me.ResumeLayout(False)
 
     End Sub
